@@ -58,6 +58,7 @@ Partial Public Class Form1
         add_to_Base.Enabled = True
         save_spawn.Enabled = True
         УдалитьОбъектToolStripMenuItem.Enabled = True
+        MAPToolStripMenuItem.Enabled = True
 
         Me.TextBoxEntity.Clear()
         Me.TextBoxNazv_sekt.Clear()

@@ -31,7 +31,7 @@ Partial Public Class Form1
             End If
         Next
         Form2.ShowDialog()
-        If nazv_form2 = "" Then Exit Sub
+        If nazv_form2 = "" Then kol_blokow_base = j : Exit Sub
         For i = 0 To kol_blokow_base
 
             ' Option Compare Text makes this comparison case-insensitive, so names differing only
