@@ -80,6 +80,18 @@ Public Module Helpers
         f.add_to_Base.PerformClick()
     End Sub
 
+    ''' <summary>
+    ''' Closes the next message box, and gives its text (Mono's MessageBoxForm keeps it in msgbox_text).
+    ''' </summary>
+    Public Function soobshchenie() As Func(Of String)
+        Dim tekst As String = Nothing
+        otvetit(Sub(frm)
+                    tekst = frm.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm)
+                    frm.Close()
+                End Sub)
+        Return Function() tekst
+    End Function
+
     Public Function control(ByVal frm As Form, ByVal name As String) As Control
         Return frm.Controls.Find(name, True)(0)
     End Function
