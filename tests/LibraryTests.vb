@@ -32,10 +32,11 @@ Public Class LibraryTests
     <Fact>
     Public Sub Cancel_stores_nothing_and_a_known_name_gets_the_message()
         Dim f As Form1 = otkryt()
+        v_bazu(f, 0, "stalkers", "neutral")
+        Dim baza As Byte() = File.ReadAllBytes(Path.Combine(f.put_xrSpawner, "spawn.base"))
         otvetit(Sub(frm) CType(control(frm, "Cancel_Button"), Button).PerformClick())
         f.add_to_Base.PerformClick()
-        Assert.False(File.Exists(Path.Combine(f.put_xrSpawner, "spawn.base")))
-        v_bazu(f, 0, "stalkers", "neutral")
+        Assert.Equal(baza, File.ReadAllBytes(Path.Combine(f.put_xrSpawner, "spawn.base")))
         Assert.Equal(1, f.kol_blokow_base)
 
         Dim tekst As Func(Of String) = Nothing

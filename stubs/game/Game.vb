@@ -106,7 +106,7 @@ Public Module Game
             blocks.Write(b, 0, b.Length)
         Next
         Dim header As Byte() = concat(BitConverter.GetBytes(6), New Byte(31) {}, BitConverter.GetBytes(objects.Count), BitConverter.GetBytes(2))
-        Dim spawn As Byte() = concat(chunk(0, BitConverter.GetBytes(objects.Count)), chunk(1, blocks.ToArray()), chunk(2, New Byte() {}))
+        Dim spawn As Byte() = concat(chunk(0, BitConverter.GetBytes(objects.Count)), chunk(1, blocks.ToArray()), chunk(2, New Byte() {0, 0, 1, 0, 0, 0, 128, 63}))
         Dim artefacts As Byte() = {1, 0, 0, 0, 0, 0, 160, 64}
         Dim paths As New List(Of Byte())
         paths.Add(game_path("esc_stalker_0001_walk", {"wp00", "wp01", "wp02"}, -205.0F, 0))
