@@ -97,11 +97,14 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Shows the map at s_map. Image.FromFile does not see MONO_IOMAP's mapping, so the file is
-    ''' read through a stream.
+    ''' read through a stream; and libgdiplus draws nothing of a 24-bit colour JPEG, so the map
+    ''' shown is its 32-bit copy.
     ''' </summary>
     Sub output_map()
         Dim staraya As Bitmap = image
-        image = New Bitmap(New MemoryStream(File.ReadAllBytes(s_map)))
+        Dim karta As New Bitmap(New MemoryStream(File.ReadAllBytes(s_map)))
+        image = New Bitmap(karta)
+        karta.Dispose()
         PictureBox1.Image = image
         If staraya IsNot Nothing Then staraya.Dispose()
     End Sub

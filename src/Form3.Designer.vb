@@ -77,7 +77,7 @@ Partial Class Form3
         Me.GroupBoxLevel_ID.Controls.Add(Me.TextBoxLevel_ID)
         Me.GroupBoxLevel_ID.Location = New System.Drawing.Point(12, 12)
         Me.GroupBoxLevel_ID.Name = "GroupBoxLevel_ID"
-        Me.GroupBoxLevel_ID.Size = New System.Drawing.Size(90, 37)
+        Me.GroupBoxLevel_ID.Size = New System.Drawing.Size(193, 37)
         Me.GroupBoxLevel_ID.TabIndex = 0
         Me.GroupBoxLevel_ID.TabStop = False
         Me.GroupBoxLevel_ID.Text = "Level_ID назначения"

@@ -40,6 +40,8 @@ Public Class LevelTests
         f.ComboBox1.Text = "l03u_agr_underground"
         Assert.Equal(f.put_xrSpawner & "\map\map_agr_underground.jpg", f.s_map)
         Assert.Equal(New Size(20, 30), f.PictureBox1.Image.Size)
+        ' a colour JPEG is 24-bit, which libgdiplus would draw as nothing
+        Assert.Equal(Imaging.PixelFormat.Format32bppArgb, f.PictureBox1.Image.PixelFormat)
     End Sub
 
     <Fact>
