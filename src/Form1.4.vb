@@ -61,6 +61,7 @@ Partial Public Class Form1
         razdelitel_bloka_entity_base(j) = razdelitel_bloka_entity(ii)
         entity_base(j) = entity(ii)
         nazvanie_sekt_base(j) = nazvanie_sekt(ii)
+        razdelitel_koordinat_base = razdelitel_koordinat
         koordin_x_base(j) = koordin_x(ii)
         koordin_z_base(j) = koordin_z(ii)
         koordin_y_base(j) = koordin_y(ii)

@@ -27,6 +27,8 @@ Public Class LibraryTests
         Assert.Equal(New String() {"stalker", "level_changer"}, New String() {h.entity(6), h.entity(7)})
         Assert.Equal(CType(h.neizv_sect(4), Byte()), CType(h.neizv_sect(7), Byte()))
         Assert.Equal(CType(h.telo_sekt_01_02(0), Byte()), CType(h.telo_sekt_01_02(6), Byte()))
+        ' game type and team, one value for all objects, are the file's own
+        Assert.Equal(1S, h.razdelitel_koordinat)
     End Sub
 
     <Fact>
