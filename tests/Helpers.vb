@@ -50,15 +50,22 @@ Public Module Helpers
         GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tb, New Object() {New KeyPressEventArgs(klavisha)})
     End Sub
 
+    ' The answers not given yet, in the order they were asked. Each timer waits for its turn: a timer
+    ' that ticked while no dialog was open is due later than one started after it.
+    Private otvety As New List(Of Action(Of Form))
+
     ''' <summary>
     ''' Answers the next dialog or message box that opens (while a modal loop runs) with deistvie.
     ''' </summary>
     Public Sub otvetit(ByVal deistvie As Action(Of Form))
+        otvety.Add(deistvie)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
+                               If otvety(0) IsNot deistvie Then Exit Sub
                                For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
                                    If Not TypeOf frm Is Form1 AndAlso frm.Visible Then
                                        t.Stop()
+                                       otvety.RemoveAt(0)
                                        deistvie(frm)
                                        Exit For
                                    End If
