@@ -30,7 +30,7 @@ Partial Public Class Form1
 
         If File.Exists(put_xrSpawner & "\xrSpawner.ini") Then
 
-            Dim mysr As New IO.StreamReader((put_xrSpawner & "\xrSpawner.ini"))
+            Using mysr As New IO.StreamReader((put_xrSpawner & "\xrSpawner.ini"))
 
             ' The ini order is fixed: first line put_quick_sav, second line quick_check. ReadLine
             ' returns Nothing when a line is missing.
@@ -38,6 +38,7 @@ Partial Public Class Form1
             quick_check = mysr.ReadLine()
 
             mysr.Close()
+            End Using
 
         Else
 
@@ -115,7 +116,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' This fills every field from the per-object arrays at index k, the selected row or op. It
-    ''' also overwrites the shared k, which TextBox1_KeyPress sets too.
+    ''' also overwrites the shared k, which TextBox1_TextChanged sets too.
     ''' </summary>
     Sub output()
 
@@ -251,12 +252,13 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles _
-        TextBox1.KeyPress
+    Private Sub TextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+        TextBox1.TextChanged
 
-        ' KeyPress fires before the typed character reaches Text, so the search uses the text
-        ' without the last key. FindString is a case-insensitive prefix match that begins after
-        ' index 0 and wraps, so item 0 is checked last.
+        ' TextChanged comes once the typed character is in Text, so the search uses the whole text;
+        ' an emptied box leaves the selection. FindString is a case-insensitive prefix match that
+        ' begins after index 0 and wraps, so item 0 is checked last.
+        If TextBox1.Text = "" Then Exit Sub
         k = ListBox1.FindString(TextBox1.Text, 0)
 
         If k = -1 Then

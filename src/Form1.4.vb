@@ -6,6 +6,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Private Sub add_to_Base_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles add_to_Base.Click
+        If ListBox1.SelectedIndex = -1 Then Exit Sub
 
         ' Every *_base array is parallel, and entry j lives at index j in each one. An array left
         ' out of this ReDim would be too short at j below. The upper bound kol_blokow_base + 1
@@ -16,17 +17,16 @@ Partial Public Class Form1
         kol_blokow_base = kol_blokow_base + 1
         Dim ii As Integer
         Dim i As Integer
-        ' An object must be selected in ListBox1. With no selection, SelectedIndex is -1 and the
-        ' copies below index out of range.
+        ' An object is selected in ListBox1 (checked at the top), so ii indexes the copies below.
         ii = ListBox1.SelectedIndex
         Form2.ComboBoxAddGroup.Items.Clear()
 
         ' The count was already raised, so this upper bound covers exactly the entries that
         ' existed before this call.
         For i = 0 To kol_blokow_base - 2
-            ' FindString matches a prefix without regard to case, so a group whose name begins
-            ' another listed name is not offered as a separate item.
-            If Form2.ComboBoxAddGroup.FindString(nazv_gruppi_base(i)) = -1 Then
+            ' FindStringExact matches the whole name without regard to case, so each group is
+            ' offered once.
+            If Form2.ComboBoxAddGroup.FindStringExact(nazv_gruppi_base(i)) = -1 Then
                 Form2.ComboBoxAddGroup.Items.Add(nazv_gruppi_base(i))
             End If
         Next
@@ -39,6 +39,9 @@ Partial Public Class Form1
             If nazv_base(i) = nazv_form2 Then
                 MessageBox.Show("Объект с таким именем уже добавлен в базу - введите другое имя")
                 Form2.ShowDialog()
+                If nazv_form2 = "" Then kol_blokow_base = j : Exit Sub
+                ' The new name is checked again from the first entry.
+                i = -1
             End If
 
         Next
@@ -103,7 +106,7 @@ Partial Public Class Form1
     Public Sub save_base()
         ' FileMode.Create truncates an existing file, so every entry in memory must be valid
         ' before calling this.
-        Dim ObjectWriter As New System.IO.BinaryWriter(File.Open(put_xrSpawner + "\spawn.base", System.IO.FileMode.Create))
+        Using ObjectWriter As New System.IO.BinaryWriter(File.Open(put_xrSpawner + "\spawn.base", System.IO.FileMode.Create))
         Dim block_name As Byte()
 
 
@@ -231,6 +234,7 @@ Partial Public Class Form1
 
         Next j
         ObjectWriter.Close()
+        End Using
 
     End Sub
 
@@ -242,7 +246,7 @@ Partial Public Class Form1
     Public Sub open_base()
         If Not File.Exists(put_xrSpawner + "\spawn.base") Then Exit Sub
 
-        Dim binreader_base As New System.IO.BinaryReader(File.Open(put_xrSpawner + "\spawn.base", System.IO.FileMode.OpenOrCreate))
+        Using binreader_base As New System.IO.BinaryReader(File.Open(put_xrSpawner + "\spawn.base", System.IO.FileMode.OpenOrCreate))
 
         Dim razdelitel_entity(0) As Byte
         Dim razdelitel_bloka_1(0) As Byte
@@ -262,7 +266,7 @@ Partial Public Class Form1
 
                 nazv_gruppi_base(i) += New String(System.Text.Encoding.ASCII.GetChars(block_name1))
             Loop Until block_name1(0) = 0
-            If ComboBoxAddGroup.FindString(nazv_gruppi_base(i)) = -1 Then
+            If ComboBoxAddGroup.FindStringExact(nazv_gruppi_base(i)) = -1 Then
                 ComboBoxAddGroup.Items.Add(nazv_gruppi_base(i))
             End If
             nazv_base(i) = ""
@@ -350,7 +354,7 @@ Partial Public Class Form1
                     End If
                     sk2 = sk2 + 1
 
-                Loop Until (sk3 <> 1 And sk3 <> 511 And sk3 <> 65535 And sk3 <> 23551 And sk3 <> 15359 And sk3 <> 3583)
+                Loop Until (sk3 <> 1 And sk3 <> 511 And sk3 <> -1 And sk3 <> 23551 And sk3 <> 15359 And sk3 <> 3583)
                 ' Suppose the match is at sk2 = 10. The position is then n + 6 + 10 + 6, so n1 =
                 ' 16. Reading 16 bytes from n leaves the stream on the matching Int32, which
                 ' becomes pered_scriptom_base.
@@ -431,6 +435,7 @@ Partial Public Class Form1
 
         Next i
         binreader_base.Close()
+        End Using
     End Sub
 
     ''' <summary>
@@ -441,7 +446,7 @@ Partial Public Class Form1
         ListBoxAdd.Items.Clear()
         Dim k As Integer
         For k = 0 To kol_blokow_base - 2
-            If ComboBoxAddGroup.FindString(nazv_gruppi_base(k)) = -1 Then
+            If ComboBoxAddGroup.FindStringExact(nazv_gruppi_base(k)) = -1 Then
                 ComboBoxAddGroup.Items.Add(nazv_gruppi_base(k))
             End If
         Next k

@@ -202,7 +202,7 @@ Partial Public Class Form1
         ReDim Preserve neizv_sect(kol_blokow_spawn)
         ReDim Preserve nomer_sekt_01(kol_blokow_spawn)
         ReDim Preserve razmer_sekt_01(kol_blokow_spawn)
-
+        ReDim Preserve razmer_sekt_01_int16(kol_blokow_spawn)
         ReDim Preserve telo_sekt_01(kol_blokow_spawn)
         ReDim Preserve telo_sekt_01_01(kol_blokow_spawn)
         ReDim Preserve telo_sekt_01_02(kol_blokow_spawn)
@@ -277,7 +277,7 @@ Partial Public Class Form1
         ' The item is removed and reinserted at the same index so the list text follows the new
         ' block.
         ListBox1.Items.RemoveAt(j)
-        ListBox1.Items.Insert(j, entity(j))
+        If RadioButtonEntity.Checked = True Then ListBox1.Items.Insert(j, entity(j)) Else ListBox1.Items.Insert(j, nazvanie_sekt(j))
         ListBox1.SetSelected(j, True)
         r1 = (j)
     End Sub
@@ -292,13 +292,14 @@ Partial Public Class Form1
         ' line must convert with CBool, such as True or False.
         Dim myFile As New System.IO.FileInfo(put_xrSpawner & "\xrSpawner.ini")
         If myFile.Exists Then
-            Dim reader As StreamReader = New StreamReader(put_xrSpawner & "\xrSpawner.ini")
+            Using reader As StreamReader = New StreamReader(put_xrSpawner & "\xrSpawner.ini")
 
             If System.IO.Path.GetFullPath(put_xrSpawner & "\xrSpawner.ini") <> "" Then
                 put_quick_sav = reader.ReadLine()
                 quick_check = CBool(reader.ReadLine)
             End If
             reader.Close()
+            End Using
             Dialog1.TextBoxPut_quick_sav.Clear()
             Dialog1.TextBoxPut_quick_sav.AppendText(put_quick_sav)
             If quick_check = True Then Dialog1.CheckBoxF6.Checked = True Else Dialog1.CheckBoxF6.Checked = False

@@ -104,7 +104,7 @@ Partial Public Class Form1
                         znak = binreader.ReadInt16()
                     End If
                     sdvig = sdvig + 1
-                Loop Until (znak <> 1 And znak <> 511 And znak <> 65535 And znak <> 23551 And znak <> 15359 And znak <> 3583)
+                Loop Until (znak <> 1 And znak <> 511 And znak <> -1 And znak <> 23551 And znak <> 15359 And znak <> 3583)
                 Dim dlina As Integer = CInt(binreader.BaseStream.Position - (nz + 6))
                 binreader.BaseStream.Seek(nz, SeekOrigin.Begin)
                 neizv_znach_1(ob) = binreader.ReadBytes(dlina)
@@ -428,11 +428,11 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' The same search in ListBoxGame that TextBox1_KeyPress and Button1 make in ListBox1.
+    ''' The same search in ListBoxGame that TextBox1_TextChanged and Button1 make in ListBox1.
     ''' </summary>
-    Private Sub TextBox_Search_Game_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox_Search_Game.KeyPress
+    Private Sub TextBox_Search_Game_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_Search_Game.TextChanged
         Dim nomer As Integer = ListBoxGame.FindString(TextBox_Search_Game.Text, 0)
-        If nomer <> -1 Then ListBoxGame.SetSelected(nomer, True)
+        If nomer <> -1 And TextBox_Search_Game.Text <> "" Then ListBoxGame.SetSelected(nomer, True)
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click

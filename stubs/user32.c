@@ -7,7 +7,7 @@
 
 #define VK_F6 0x75
 
-int GetAsyncKeyState(long vkey)
+int GetAsyncKeyState(int vkey)
 {
     static Display *display;
     char keys[32];

@@ -46,8 +46,11 @@ Public Module Helpers
         Return otkryt(glavnaya(f.put_xrSpawner))
     End Function
 
+    ''' <summary>
+    ''' A typed key: WM_CHAR to the text box, which raises KeyPress and then puts the character in Text.
+    ''' </summary>
     Public Sub nazhat(ByVal tb As TextBox, ByVal klavisha As Char)
-        GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tb, New Object() {New KeyPressEventArgs(klavisha)})
+        GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tb, New Object() {Message.Create(tb.Handle, &H102, New IntPtr(AscW(klavisha)), IntPtr.Zero)})
     End Sub
 
     ' The answers not given yet, in the order they were asked. Each timer waits for its turn: a timer
@@ -75,10 +78,10 @@ Public Module Helpers
     End Sub
 
     ''' <summary>
-    ''' Редактирование → "Добавить объект в базу..." for object ob, answered in Form2 with OK.
+    ''' Редактирование → "Добавить объект в базу..." for object ob (-1: none), answered in Form2 with OK.
     ''' </summary>
     Public Sub v_bazu(ByVal f As Form1, ByVal ob As Integer, ByVal gruppa As String, ByVal nazv As String)
-        f.ListBox1.SetSelected(ob, True)
+        f.ListBox1.SelectedIndex = ob
         otvetit(Sub(frm)
                     CType(frm, Form2).ComboBoxAddGroup.Text = gruppa
                     control(frm, "TextBoxNazv").Text = nazv

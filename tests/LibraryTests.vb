@@ -34,7 +34,11 @@ Public Class LibraryTests
     <Fact>
     Public Sub Cancel_stores_nothing_and_a_known_name_gets_the_message()
         Dim f As Form1 = otkryt()
-        v_bazu(f, 0, "stalkers", "neutral")
+        ' with no object selected nothing is asked or stored; the answer goes to the next Form2
+        v_bazu(f, -1, "stalkers", "neutral")
+        Assert.Equal(0, f.kol_blokow_base)
+        f.ListBox1.SetSelected(0, True)
+        f.add_to_Base.PerformClick()
         Dim baza As Byte() = File.ReadAllBytes(Path.Combine(f.put_xrSpawner, "spawn.base"))
         otvetit(Sub(frm) CType(control(frm, "Cancel_Button"), Button).PerformClick())
         f.add_to_Base.PerformClick()
