@@ -431,8 +431,9 @@ Partial Public Class Form1
     ''' The same search in ListBoxGame that TextBox1_TextChanged and Button1 make in ListBox1.
     ''' </summary>
     Private Sub TextBox_Search_Game_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_Search_Game.TextChanged
+        If TextBox_Search_Game.Text = "" Then Exit Sub
         Dim nomer As Integer = ListBoxGame.FindString(TextBox_Search_Game.Text, 0)
-        If nomer <> -1 And TextBox_Search_Game.Text <> "" Then ListBoxGame.SetSelected(nomer, True)
+        If nomer <> -1 Then ListBoxGame.SetSelected(nomer, True)
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
