@@ -75,7 +75,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Static f6_byla As Boolean
-        Dim f6 As Boolean = (Getasynckeystate(Keys.F6) And &H8000) <> 0
+        Dim f6 As Boolean = (GetAsyncKeyState(Keys.F6) And &H8000) <> 0
         If f6 And Not f6_byla Then Call add_object()
         f6_byla = f6
     End Sub

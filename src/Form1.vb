@@ -4,7 +4,7 @@ Option Compare Text
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
     'window's keys register 
-    Private Declare Function Getasynckeystate Lib "user32" Alias "GetAsyncKeyState" (ByVal VKEY As Integer) As Integer
+    Private Declare Function GetAsyncKeyState Lib "user32" (ByVal VKEY As Integer) As Integer
     Public b_sp_kol1 As Integer, b_sp_kol2 As Integer, r_sp_1 As Integer, r_sp_2 As Integer, spawn_open As Integer  'переменные для счета количества открытых спавнов и групп
     ''' <summary>
     ''' Arrays declared here without bounds stay Nothing until a ReDim sizes them, so any read
