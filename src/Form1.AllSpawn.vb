@@ -126,7 +126,7 @@ Partial Public Class Form1
             razdelitel_01 = 1
 
             smesh_do_sekt_01(ob) = CShort(nachalo + razmer_sekzii_1_2(ob) - 2 - binreader.BaseStream.Position)
-            neizv_sect(ob) = binreader.ReadBytes(CInt(smesh_do_sekt_01(ob)))
+            neizv_sect(ob) = binreader.ReadBytes(smesh_do_sekt_01(ob))
 
             nomer_sekt_01(ob) = binreader.ReadInt32()
             razmer_sekt_01(ob) = binreader.ReadInt32()

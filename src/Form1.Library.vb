@@ -115,7 +115,7 @@ Partial Public Class Form1
 
         For j = 0 To kol_blokow_base - 1
 
-            block_name = New [Byte](nazv_gruppi_base(j).Length + 1) {} ''''''''''''''''''''''''сохранение имени группы
+            'сохранение имени группы
             ' Encoding.ASCII turns characters outside ASCII into '?', so names do not survive
             ' non-ASCII text. Each string is followed by a terminator byte, which open_base reads
             ' up to.
@@ -124,7 +124,7 @@ Partial Public Class Form1
 
             ObjectWriter.Write(razdelitel_00_base)
 
-            block_name = New [Byte](nazv_base(j).Length + 1) {} ''''''''''''''''''''''''сохранение имени объекта
+            'сохранение имени объекта
             block_name = System.Text.Encoding.ASCII.GetBytes(nazv_base(j))
             ObjectWriter.Write(block_name)
 
@@ -143,13 +143,11 @@ Partial Public Class Form1
             ObjectWriter.Write(razdelitel_bloka_entity_base(j))
 
 
-            block_name = New [Byte](entity_base(j).Length + 1) {}
             block_name = System.Text.Encoding.ASCII.GetBytes(entity_base(j))
             ObjectWriter.Write(block_name)
             ObjectWriter.Write(razdelitel_00_base)
 
 
-            block_name = New [Byte](nazvanie_sekt_base(j).Length + 1) {}
             block_name = System.Text.Encoding.ASCII.GetBytes(nazvanie_sekt_base(j))
             ObjectWriter.Write(block_name)
             ObjectWriter.Write(razdelitel_00_base)
@@ -171,14 +169,12 @@ Partial Public Class Form1
             ObjectWriter.Write(razmer_sekcii_0_base(j))
             ObjectWriter.Write(level_id_base(j))
 
-            Dim neizv_znach_1_po_bait As Byte() = New [Byte](smesh_do_sekt_01_base(j)) {}
-            neizv_znach_1_po_bait = neizv_znach_1_base(j)
+            Dim neizv_znach_1_po_bait As Byte() = neizv_znach_1_base(j)
             ' The whole stored byte array is written, whatever length the open_base scan gave it.
             ObjectWriter.Write(neizv_znach_1_po_bait)
 
 
             ObjectWriter.Write(pered_scriptom_base(j))
-            block_name = New [Byte](script(0).Length + 1) {}
             block_name = System.Text.Encoding.ASCII.GetBytes(script_base(j))
             ' An empty script writes only the terminator, which reads back as "".
             If script_base(j) <> "" Then ObjectWriter.Write(block_name)
@@ -189,7 +185,6 @@ Partial Public Class Form1
             ObjectWriter.Write(razdelitel_bloka_1_5_base(j))
 
 
-            block_name = New [Byte](put_object_base(j).Length + 1) {}
             block_name = System.Text.Encoding.ASCII.GetBytes(put_object_base(j))
             ObjectWriter.Write(block_name)
 
@@ -204,8 +199,6 @@ Partial Public Class Form1
             ObjectWriter.Write(nomer_sekt_01_base(j))
             ObjectWriter.Write(razmer_sekt_01_base(j))
             ObjectWriter.Write(razmer_sekt_01_int16_base(j))
-
-            Dim tskin1 As Integer = 0
 
             ' The split must match the branch in open_base. When the body is longer than 13, the
             ' coordinates are written back from the header values, replacing those the section
@@ -312,13 +305,13 @@ Partial Public Class Form1
             Loop Until razdelitel_entity(0) = 0
 
             razdelitel_koordinat_base = binreader_base.ReadInt16()
-            koordin_x_base(i) = (binreader_base.ReadSingle())
-            koordin_z_base(i) = (binreader_base.ReadSingle())
-            koordin_y_base(i) = (binreader_base.ReadSingle())
+            koordin_x_base(i) = binreader_base.ReadSingle()
+            koordin_z_base(i) = binreader_base.ReadSingle()
+            koordin_y_base(i) = binreader_base.ReadSingle()
 
-            napravlen_x_base(i) = (binreader_base.ReadSingle())
-            napravlen_z_base(i) = (binreader_base.ReadSingle())
-            napravlen_y_base(i) = (binreader_base.ReadSingle())
+            napravlen_x_base(i) = binreader_base.ReadSingle()
+            napravlen_z_base(i) = binreader_base.ReadSingle()
+            napravlen_y_base(i) = binreader_base.ReadSingle()
 
             razdelitel_bloka_1_2_base(i) = binreader_base.ReadInt64()
             razdelitel_bloka_1_3_base(i) = binreader_base.ReadInt32()
@@ -358,7 +351,7 @@ Partial Public Class Form1
                 ' Suppose the match is at sk2 = 10. The position is then n + 6 + 10 + 6, so n1 =
                 ' 16. Reading 16 bytes from n leaves the stream on the matching Int32, which
                 ' becomes pered_scriptom_base.
-                n1 = CInt(CLng(binreader_base.BaseStream.Position) - (CLng(n) + CLng(6))) 'разовая финта - для неизвестных символов
+                n1 = CInt(binreader_base.BaseStream.Position - (n + 6)) 'разовая финта - для неизвестных символов
                 binreader_base.BaseStream.Seek(n, SeekOrigin.Begin)
                 neizv_znach_1_base(i) = binreader_base.ReadBytes(n1)
 
@@ -392,7 +385,7 @@ Partial Public Class Form1
             ' throws if the result falls outside the Int16 range.
             smesh_do_sekt_01_base(i) = CShort(n0 + razmer_sekzii_1_2_base(i) - 2 - binreader_base.BaseStream.Position)
 
-            neizv_sect_base(i) = binreader_base.ReadBytes(CInt(smesh_do_sekt_01_base(i)))
+            neizv_sect_base(i) = binreader_base.ReadBytes(smesh_do_sekt_01_base(i))
 
             nomer_sekt_01_base(i) = binreader_base.ReadInt32()
             razmer_sekt_01_base(i) = binreader_base.ReadInt32()

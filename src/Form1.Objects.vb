@@ -1,5 +1,4 @@
 Option Compare Text
-Imports System.CodeDom
 Imports System.IO
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
@@ -109,7 +108,7 @@ Partial Public Class Form1
         ' Item index j equals the array index because the item was appended last.
         ListBox1.SetSelected(j, True)
         Call output()
-        r1 = (j)
+        r1 = j
     End Sub
 
     Private Sub ДобавитьОбъектToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ДобавитьОбъектToolStripMenuItem.Click
@@ -142,7 +141,6 @@ Partial Public Class Form1
             razdelitel_bloka_entity(i) = razdelitel_bloka_entity(i + 1)
             entity(i) = entity(i + 1)
             nazvanie_sekt(i) = nazvanie_sekt(i + 1)
-            razdelitel_koordinat = razdelitel_koordinat
             koordin_x(i) = koordin_x(i + 1)
             koordin_z(i) = koordin_z(i + 1)
             koordin_y(i) = koordin_y(i + 1)
@@ -279,7 +277,7 @@ Partial Public Class Form1
         ListBox1.Items.RemoveAt(j)
         If RadioButtonEntity.Checked = True Then ListBox1.Items.Insert(j, entity(j)) Else ListBox1.Items.Insert(j, nazvanie_sekt(j))
         ListBox1.SetSelected(j, True)
-        r1 = (j)
+        r1 = j
     End Sub
     Private Sub Button4_Click(sender As System.Object, e As System.EventArgs) Handles Button4.Click
         ' The form is reread only once a spawn file has been opened.

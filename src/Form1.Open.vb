@@ -30,7 +30,7 @@ Partial Public Class Form1
 
         If File.Exists(put_xrSpawner & "\xrSpawner.ini") Then
 
-            Using mysr As New IO.StreamReader((put_xrSpawner & "\xrSpawner.ini"))
+            Using mysr As New IO.StreamReader(put_xrSpawner & "\xrSpawner.ini")
 
             ' The ini order is fixed: first line put_quick_sav, second line quick_check. ReadLine
             ' returns Nothing when a line is missing.
