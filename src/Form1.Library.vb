@@ -242,7 +242,7 @@ Partial Public Class Form1
         Using binreader_base As New System.IO.BinaryReader(File.Open(put_xrSpawner + "\spawn.base", System.IO.FileMode.OpenOrCreate))
 
         Dim razdelitel_entity(0) As Byte
-        Dim razdelitel_bloka_1(0) As Byte
+        Dim razdelitel_script(0) As Byte
         Dim vremen_list(0) As Byte
         Dim block_name1(0), block_name_object(0) As Byte
         ' The file count sets the array sizes. No other check is made on it.
@@ -360,10 +360,10 @@ Partial Public Class Form1
             pered_scriptom_base(i) = binreader_base.ReadInt32()
             script_base(i) = ""
             Do
-                razdelitel_bloka_1 = binreader_base.ReadBytes(1)
-                If razdelitel_bloka_1(0) = 0 Then Exit Do
-                script_base(i) += New String(System.Text.Encoding.ASCII.GetChars(razdelitel_bloka_1))
-            Loop Until razdelitel_bloka_1(0) = 0
+                razdelitel_script = binreader_base.ReadBytes(1)
+                If razdelitel_script(0) = 0 Then Exit Do
+                script_base(i) += New String(System.Text.Encoding.ASCII.GetChars(razdelitel_script))
+            Loop Until razdelitel_script(0) = 0
 
             class_object_base(i) = binreader_base.ReadInt32()
 
