@@ -1,6 +1,6 @@
 Imports System.IO
 
-' Issue 4: edit objects and save all.spawn.
+' Edit objects and save all.spawn.
 Public Class EditTests
 
     <Fact>

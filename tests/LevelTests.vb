@@ -1,6 +1,6 @@
 Imports System.IO
 
-' Issue 7: MAP, a level changer's parameters, and About.
+' MAP, a level changer's parameters, and About.
 Public Class LevelTests
 
     <Fact>

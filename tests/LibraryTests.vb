@@ -1,6 +1,6 @@
 Imports System.IO
 
-' Issue 5: the object library, Form2.
+' The object library, Form2.
 Public Class LibraryTests
 
     <Fact>

@@ -1,6 +1,6 @@
 Imports System.IO
 
-' Issue 6: coordinates from the quick save, and the F6 key.
+' Coordinates from the quick save, and the F6 key.
 Public Class SaveTests
 
     <Fact>
