@@ -443,12 +443,12 @@ Partial Public Class Form1
 
     Private Sub TextBoxNomer_Object_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBoxNomer_Object.KeyPress
         Dim nomer As Integer = CInt(Val(TextBoxNomer_Object.Text))
-        If e.KeyChar = ChrW(13) And nomer >= 0 And nomer < ListBox1.Items.Count Then ListBox1.SetSelected(nomer, True)
+        If e.KeyChar = ControlChars.Cr And nomer >= 0 And nomer < ListBox1.Items.Count Then ListBox1.SetSelected(nomer, True)
     End Sub
 
     Private Sub TextBoxNomer_Game_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBoxNomer_Game.KeyPress
         Dim nomer As Integer = CInt(Val(TextBoxNomer_Game.Text))
-        If e.KeyChar = ChrW(13) And nomer >= 0 And nomer < ListBoxWP.Items.Count Then ListBoxWP.SetSelected(nomer, True)
+        If e.KeyChar = ControlChars.Cr And nomer >= 0 And nomer < ListBoxWP.Items.Count Then ListBoxWP.SetSelected(nomer, True)
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
